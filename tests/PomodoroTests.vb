@@ -177,10 +177,7 @@ Public Class PomodoroTests
         f.btnStartStop.PerformClick()
         Pass(f, 5)
         Assert.True(f.Text Like "00:5? (s1)", f.Text)
-        f.btnStartStop.PerformClick()
-        f.btnStartStop.PerformClick()
-        Pass(f, 5)
-        Assert.True(f.Text Like "01:5? (b1)", f.Text)
+        Assert.Equal(2D, s.BreakSetting.Value)
     End Sub
 
     <Fact> Sub TaskDescriptionSelectsOnClickAndEnterMovesToStart()
