@@ -88,6 +88,8 @@ Public Class frmPomodoro
                         My.Computer.Audio.Play(My.Resources.alarm_clock__short_, AudioPlayMode.Background)
                     ElseIf frmSet.chkBeepSoundsOn.CheckState = CheckState.Checked Then
                         My.Computer.Audio.Play(My.Resources.Windows_User_Account_Control, AudioPlayMode.Background)
+                    Else
+                        My.Computer.Audio.Stop()
                     End If
 
                 Else

@@ -36,11 +36,15 @@ Public Class PomodoroTests
         Loop
     End Sub
 
-    'Asserts which clip My.Computer.Audio was given last, told by its length (Mono keeps its player in m_Player).
-    Private Shared Sub AssertPlayed(clip As IO.Stream)
+    'The player My.Computer.Audio was given last (Mono keeps it in m_Player).
+    Private Shared Function Player() As Media.SoundPlayer
         Dim audio = Global.WindowsApplication1.My.MyProject.Computer.Audio
-        Dim player = audio.GetType().GetField("m_Player", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(audio)
-        Assert.Equal(clip.Length, CType(player, Media.SoundPlayer).Stream.Length)
+        Return audio.GetType().GetField("m_Player", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(audio)
+    End Function
+
+    'Asserts which clip My.Computer.Audio was given last, told by its length.
+    Private Shared Sub AssertPlayed(clip As IO.Stream)
+        Assert.Equal(clip.Length, Player().Stream.Length)
     End Sub
 
     Private Shared Sub AssertStopped(f As frmPomodoro, title As String)
@@ -115,6 +119,11 @@ Public Class PomodoroTests
         Pass(f, 300)
         AssertStopped(f, "2nd session next")
         AssertPlayed(Sounds.Windows_User_Account_Control)
+        s.chkBeepSoundsOn.Checked = False
+        f.btnStartStop.PerformClick()
+        Pass(f, 1500)
+        AssertStopped(f, "2nd break next")
+        Assert.True(GetType(Media.SoundPlayer).GetField("stopped", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Player()), "the ticking still loops")
     End Sub
 
     <Fact> Sub StopByHandEndsTheStage()
