@@ -154,7 +154,7 @@ Public Class frmPomodoro
         End If
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmPomodoro_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         frmSet = New frmSettings
         btnStartStop.BackColor = Color.LightGreen
         ' The default colour is captured before any recolouring, so Stop can restore it.
