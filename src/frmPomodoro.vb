@@ -49,9 +49,9 @@ Public Class frmPomodoro
                 End If
 
                 ' Stage starts at 0, so the first Start gives FirstSession, and after BigBreak it
-                ' wraps back to 1.
+                ' wraps back to FirstSession.
                 Stage += 1
-                If Stage > 8 Then Stage = 1
+                If Stage > StageEnum.BigBreak Then Stage = StageEnum.FirstSession
 
                 Select Case Stage
                     Case StageEnum.FirstSession, StageEnum.SecondSession, StageEnum.ThirdSession, StageEnum.FourthSession
