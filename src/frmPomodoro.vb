@@ -146,7 +146,7 @@ Public Class frmPomodoro
 
     Private Sub frmPomodoro_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         'ignore enter key on the task description
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = ControlChars.Cr Then
             If txtTaskDescription.Focused Then
                 e.Handled = True
                 btnStartStop.Focus()
