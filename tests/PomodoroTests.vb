@@ -1,4 +1,4 @@
-'One test a job of JOBS.md, through a real frmPomodoro driven by its controls and its timer.
+'One test a job the user does, through a real frmPomodoro driven by its controls and its timer.
 Public Class PomodoroTests
     Implements IDisposable
 
